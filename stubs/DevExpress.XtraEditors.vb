@@ -1,8 +1,5 @@
 ' Stand-in for the DevExpress.XtraEditors controls that the forms use, which no registry here serves:
 ' plain Windows Forms controls with only the members that the designers call.
-Imports System.ComponentModel
-Imports System.Windows.Forms
-
 Namespace DevExpress.XtraEditors
 
     Public Class XtraForm
