@@ -20,7 +20,7 @@ Public Class TipMessage
                 System.IO.File.WriteAllText(Application.StartupPath & "\CheckWeeks.txt", "", System.Text.Encoding.UTF8)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         Me.Close()
     End Sub

@@ -22,7 +22,7 @@ Public Class TipMessage_Update
                 System.IO.File.WriteAllText(Application.StartupPath & "\CheckWeeks.txt", "", System.Text.Encoding.UTF8)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         ' This runs even if the write failed, and it ends the whole process, not just this form.
         Environment.Exit(0)
@@ -54,7 +54,7 @@ Public Class TipMessage_Update
                 System.IO.File.WriteAllText(Application.StartupPath & "\CheckWeeks.txt", "", System.Text.Encoding.UTF8)
             End If
         Catch ex As Exception
-
+            MessageBox.Show(ex.Message)
         End Try
         ' Only this button sets CheckOK true; Load resets it to False.
         CheckOK = True

@@ -120,21 +120,14 @@ Public Class JobTests
     End Sub
 
     <Fact>
-    Public Sub Buttons_CloseOrEndEvenWhenCheckWeeksCannotBeWritten()
-        Directory.CreateDirectory(WeekFile)
+    Public Sub Buttons_ShowTheWriteErrorThenCloseOrEndWhenCheckWeeksCannotBeWritten()
         Directory.CreateDirectory(ProgramWeekFile)
-        Dim Tip As New TipMessage
-        Tip.Show()
-        Tip.SimpleButton2.PerformClick()
-        Assert.True(Tip.IsDisposed)
-
-        Dim Prompt As New TipMessage_Update
-        Prompt.Show()
-        Prompt.SimpleButton1.PerformClick()
-        Assert.True(Prompt.CheckOK AndAlso Prompt.IsDisposed)
-
-        Dim Program As Process = StartProgram("/update notes")
-        Click("忽略")
-        Assert.Equal(0, ExitCode(Program))
+        For Each Press As (Arguments As String, Button As String, Code As Integer) In {("message", "确定", 0), ("/update notes", "忽略", 0), ("/update notes", "开始更新", 1)}
+            Dim Program As Process = StartProgram(Press.Arguments)
+            Click("本周不再提醒！")
+            Click(Press.Button)
+            Click("OK")
+            Assert.Equal(Press.Code, ExitCode(Program))
+        Next
     End Sub
 End Class
