@@ -2,8 +2,8 @@ Public Class TipMessage
     ''' <summary>
     ''' This is the same Sunday-to-Saturday week as the update prompt, fixed when the form is built.
     ''' </summary>
-    Dim WeekStart As DateTime = New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 0).AddDays(-Convert.ToInt64(Now.DayOfWeek))
-    Dim WeekEnd As DateTime = New DateTime(Now.Year, Now.Month, Now.Day, 23, 59, 59).AddDays(6 - Convert.ToInt64(Now.DayOfWeek))
+    Dim WeekStart As DateTime = New DateTime(Now.Year, Now.Month, Now.Day, 0, 0, 0).AddDays(-Now.DayOfWeek)
+    Dim WeekEnd As DateTime = New DateTime(Now.Year, Now.Month, Now.Day, 23, 59, 59).AddDays(6 - Now.DayOfWeek)
 
     Private Sub SimpleButton2_Click(sender As Object, e As EventArgs) Handles SimpleButton2.Click
         Try
