@@ -29,7 +29,7 @@ Public Class TipMessage_Update
     End Sub
 
 
-    Private Sub TipMessage_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub TipMessage_Update_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         CheckOK = False
         Try
             Dim ScreenWidth As Integer = Screen.PrimaryScreen.WorkingArea.Width
