@@ -2,8 +2,20 @@
 ' plain Windows Forms controls with only the members that the designers call.
 Namespace DevExpress.XtraEditors
 
+    ''' <summary>
+    ''' A form. Mono centres a form after its Load event, where Windows does it before: this centres it
+    ''' first, so that a position set in Load stays.
+    ''' </summary>
     Public Class XtraForm
         Inherits Form
+
+        Protected Overrides Sub OnLoad(e As EventArgs)
+            If StartPosition = FormStartPosition.CenterScreen Then
+                CenterToScreen()
+                StartPosition = FormStartPosition.Manual
+            End If
+            MyBase.OnLoad(e)
+        End Sub
     End Class
 
     Public Class SimpleButton

@@ -111,10 +111,8 @@ Public Class JobTests
     Public Sub Load_PlacesEachFormAtTheBottomRightOfTheWorkingArea()
         Dim Area As Rectangle = Screen.PrimaryScreen.WorkingArea
         For Each Form As Form In {New TipMessage, New TipMessage_Update}
-            Dim Placed As Point
-            AddHandler Form.Load, Sub() Placed = Form.Location
             Form.Show()
-            Assert.Equal(New Point(Area.Width - Form.Width - 5, Area.Height - Form.Height - 5), Placed)
+            Assert.Equal(New Point(Area.Width - Form.Width - 5, Area.Height - Form.Height - 5), Form.Location)
             Form.Close()
         Next
     End Sub
